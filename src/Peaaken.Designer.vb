@@ -51,7 +51,7 @@ Partial Class peaaken
         Me.Button1.Location = New System.Drawing.Point(0, 0)
         Me.Button1.Margin = New System.Windows.Forms.Padding(0)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 20)
+        Me.Button1.Size = New System.Drawing.Size(75, 24)
         Me.Button1.TabIndex = 3
         Me.Button1.Text = "Veereta"
         Me.Button1.UseCompatibleTextRendering = True
@@ -76,7 +76,7 @@ Partial Class peaaken
         Me.Button2.Location = New System.Drawing.Point(75, 0)
         Me.Button2.Margin = New System.Windows.Forms.Padding(0)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(75, 20)
+        Me.Button2.Size = New System.Drawing.Size(75, 24)
         Me.Button2.TabIndex = 6
         Me.Button2.Text = "Seaded"
         Me.Button2.UseCompatibleTextRendering = True

@@ -60,7 +60,7 @@ Public Class peaaken
 
         t2ringupilt.Visible = False
         progpath = CurDir()
-        taustapilt = progpath + "\images\back\taust1.jpg"
+        taustapilt = progpath + "/images/back/taust1.jpg"
 
         ' loeKoordinaadid indexes by the shared field i, which is still 0 here. The loop below
         ' reuses i, so this call must stay before it.
@@ -195,14 +195,14 @@ Public Class peaaken
     ''' are the same expression, so the box stays square.
     ''' </summary>
     Public Sub naitataringut(ByVal t2ringunumber)
-        t2ringupilt.BackgroundImage = Image.FromFile(progpath + "\images\dice\dice" & t2ringunumber & "_big.gif")
+        t2ringupilt.BackgroundImage = Image.FromFile(progpath + "/images/dice/dice" & t2ringunumber & "_big.gif")
         taringux = 669
         t2ringupilt.SetBounds(taringux, 1, Me.Width - taringux - 7, (Me.Width - taringux - 7))
 
         pilt.Refresh()
         t2ringupilt.Refresh()
         System.Threading.Thread.Sleep(400)
-        t2ringupilt.BackgroundImage = Image.FromFile(progpath + "\images\dice\dice" & t2ringunumber & ".gif")
+        t2ringupilt.BackgroundImage = Image.FromFile(progpath + "/images/dice/dice" & t2ringunumber & ".gif")
         taringux = 735
         t2ringupilt.SetBounds(taringux, 1, Me.Width - taringux - 7, (Me.Width - taringux - 7))
         pilt.Refresh()
@@ -277,7 +277,7 @@ Public Class peaaken
     Public Sub loeKoordinaadid()
         ' Each line is "x;y". Lines are stored from index i upward, so the file may hold at most
         ' 101 lines. The y value is shifted 12 px down.
-        fail = New System.IO.StreamReader(progpath + "\koord.txt")
+        fail = New System.IO.StreamReader(progpath + "/koord.txt")
         rida = fail.ReadLine
         Do While rida IsNot Nothing
             andmed = rida.Split(";")

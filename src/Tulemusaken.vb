@@ -5,24 +5,24 @@ Public Class Tulemusaken
     End Sub
 
     Private Sub Tulemusaken_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        koht1.Text = "1. koht: " + peaaken.edetabel.Item(1)
+        koht1.Text = "1. koht: " + peaaken.edetabel(1)
 
         ' Comparing with Nothing also matches an empty string, so an empty entry leaves its line
         ' blank too.
-        If peaaken.edetabel.Item(2) <> Nothing Then
-            koht2.Text = "2. koht: " + peaaken.edetabel.Item(2)
+        If peaaken.edetabel(2) <> Nothing Then
+            koht2.Text = "2. koht: " + peaaken.edetabel(2)
         Else
             koht2.Text = ""
         End If
 
-        If peaaken.edetabel.Item(3) <> Nothing Then
-            koht3.Text = "3. koht: " + peaaken.edetabel.Item(3)
+        If peaaken.edetabel(3) <> Nothing Then
+            koht3.Text = "3. koht: " + peaaken.edetabel(3)
         Else
             koht3.Text = ""
         End If
 
-        If peaaken.edetabel.Item(4) <> Nothing Then
-            koht4.Text = "4. koht: " + peaaken.edetabel.Item(4)
+        If peaaken.edetabel(4) <> Nothing Then
+            koht4.Text = "4. koht: " + peaaken.edetabel(4)
         Else
             koht4.Text = ""
         End If
