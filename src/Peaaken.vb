@@ -90,6 +90,7 @@ Public Class peaaken
         Next i
         For i = 1 To 4
             edetabel(i) = Nothing
+            playerin(i) = i <= mangijatearv
         Next
         edetabeliindeks = 1
         activeplayer = 1
