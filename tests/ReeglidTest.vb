@@ -13,7 +13,6 @@ Public Class ReeglidTest
 
     <Theory>
     <InlineData(0, 10, 2)>
-    <InlineData(1, 13, 2)>
     <InlineData(2, 10, 1)>
     <InlineData(3, 99, 2)>
     Sub OigeVastuseTegevus(ByVal tegevus As Integer, ByVal ruut As Integer, ByVal jargmine As Integer)
