@@ -18,7 +18,6 @@ Public Class ReeglidTest
     Sub OigeVastuseTegevus(ByVal tegevus As Integer, ByVal ruut As Integer, ByVal jargmine As Integer)
         UusMang(2)
         aknad.peaaken.oigeVTegevus(10) = tegevus
-        aknad.peaaken.oigeVSamm(10) = 3
         aknad.peaaken.oigevastus(10) = 1
         aknad.peaaken.kysitakse(10) = True
         Vasta(1, 10, aknad.Kysimuseaken.vastus1label)
