@@ -214,7 +214,7 @@ Public Class peaaken
         liigutatud = 0
         Do While liigutatud < mitukohta
             ' Forward steps stop at index 99. The clamp below keeps any further steps on 99, so
-            ' from 97 a roll of 6 ends on 99, not past it. Backward steps have no such clamp.
+            ' from 97 a roll of 6 ends on 99, not past it. Backward steps likewise stop at index 0.
             If edasi And playerasukoht(activeplayer) <= 99 Then
                 playerasukoht(activeplayer) += 1
             Else
@@ -222,6 +222,8 @@ Public Class peaaken
             End If
             If playerasukoht(activeplayer) > 98 Then
                 playerasukoht(activeplayer) = 99
+            ElseIf playerasukoht(activeplayer) < 0 Then
+                playerasukoht(activeplayer) = 0
             End If
             arvutaNupuAsukoht(playerasukoht(activeplayer))
             liigutatud += 1

@@ -28,13 +28,14 @@ Public Class ReeglidTest
     <Theory>
     <InlineData(0, 10, 1)>
     <InlineData(1, 7, 0)>
+    <InlineData(1, 0, 0, 12)>
     <InlineData(2, 0, 0)>
     <InlineData(3, 10, 0)>
-    Sub ValeVastuseTegevus(ByVal tegevus As Integer, ByVal ruut As Integer, ByVal veeretusTagasi As Integer)
+    Sub ValeVastuseTegevus(ByVal tegevus As Integer, ByVal ruut As Integer, ByVal veeretusTagasi As Integer, Optional ByVal samm As Integer = 3)
         UusMang(2)
         Dim veeretus As Integer = aknad.peaaken.viskaT2ringut()
         aknad.peaaken.valeVTegevus(10) = tegevus
-        aknad.peaaken.valeVSamm(10) = 3
+        aknad.peaaken.valeVSamm(10) = samm
         aknad.peaaken.oigevastus(10) = 1
         aknad.peaaken.kysitakse(10) = True
         Vasta(1, 10, aknad.Kysimuseaken.vastus2label)
