@@ -102,7 +102,7 @@ Public Class Kysimuseaken
         ' start near x = 29 rather than being centred.
         While vastus1label.Width > Me.Width - 40 Or vastus2label.Width > Me.Width - 40 Or vastus3label.Width > Me.Width - 40 Or vastus4label.Width > Me.Width - 40 'esialgu on Vastus liiga pikk või 2 rea vastused ikka samast suurusest. Madalda fonti, kuni mahub kasti
             vastusfontsuurus = vastusfontsuurus - 1
-            vastusfont = New Font("Microsoft Sans Serif", vastusfontsuurus, FontStyle.Bold)
+            vastusfont = New Font("Microsoft Sans Serif", vastusfontsuurus, FontStyle.Regular)
             vastus1label.Font = vastusfont
             vastus2label.Font = vastusfont
             vastus3label.Font = vastusfont

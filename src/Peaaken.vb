@@ -95,6 +95,7 @@ Public Class peaaken
         edetabeliindeks = 1
         activeplayer = 1
         pilt.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        If pilt.BackgroundImage IsNot Nothing Then pilt.BackgroundImage.Dispose()
         pilt.BackgroundImage = Image.FromFile(taustapilt)
         pilt.Refresh()
     End Sub
@@ -104,6 +105,7 @@ Public Class peaaken
     Private Sub pilt_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pilt.Paint
 
         i = 0
+        If taust IsNot Nothing Then taust.Dispose()
         taust = Image.FromFile(taustapilt)
         e.Graphics.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
         ' Toolbar strip across the top 25 px with light and dark bevel lines under the buttons.
@@ -196,6 +198,7 @@ Public Class peaaken
     ''' are the same expression, so the box stays square.
     ''' </summary>
     Public Sub naitataringut(ByVal t2ringunumber)
+        If t2ringupilt.BackgroundImage IsNot Nothing Then t2ringupilt.BackgroundImage.Dispose()
         t2ringupilt.BackgroundImage = Image.FromFile(progpath + "/images/dice/dice" & t2ringunumber & "_big.gif")
         taringux = 669
         t2ringupilt.SetBounds(taringux, 1, Me.Width - taringux - 7, (Me.Width - taringux - 7))
@@ -203,6 +206,7 @@ Public Class peaaken
         pilt.Refresh()
         t2ringupilt.Refresh()
         System.Threading.Thread.Sleep(400)
+        t2ringupilt.BackgroundImage.Dispose()
         t2ringupilt.BackgroundImage = Image.FromFile(progpath + "/images/dice/dice" & t2ringunumber & ".gif")
         taringux = 735
         t2ringupilt.SetBounds(taringux, 1, Me.Width - taringux - 7, (Me.Width - taringux - 7))
