@@ -5,7 +5,7 @@ Public Class Kysimuseaken
     Dim vastusfont As System.Drawing.Font 'Kysimuse loomiseks vaja- defineerime fondi nime
     Dim vastusfontsuurus As Integer 'kysimuse loomiseks vaja- defineerime fondi suuruse
 
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Kysimuseaken_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'seab kysimuseakna peaakna kliendiala kohale
         Me.SetBounds(peaaken.Bounds.X + peaaken.BorderWidth - 1, peaaken.Bounds.Y + peaaken.TitlebarHeight + 3, peaaken.ClientSize.Width, peaaken.ClientSize.Height)
         ' Esitakysimus must run first, because muudafont measures the new text.

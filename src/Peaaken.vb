@@ -53,8 +53,8 @@ Public Class peaaken
     Public TitlebarHeight As Integer = (Me.Height - Me.ClientSize.Height) - 2 * BorderWidth
     Public taustapilt As String
 
-    'Form1 käivitub ----------------------------------------------------------------------------------------------------------------------------------------------
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    'peaaken käivitub ----------------------------------------------------------------------------------------------------------------------------------------------
+    Private Sub peaaken_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Seaded.Visible = True
         Vastusoige_label.Parent = pilt
 

@@ -4,7 +4,7 @@ Public Class Tulemusaken
         peaaken.joondamangijad()
     End Sub
 
-    Private Sub Tulemusaken_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+    Private Sub Tulemusaken_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         koht1.Text = "1. koht: " + peaaken.edetabel(1)
 
         ' Comparing with Nothing also matches an empty string, so an empty entry leaves its line
