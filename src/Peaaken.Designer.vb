@@ -21,9 +21,9 @@ Partial Class peaaken
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(peaaken))
         Me.pilt = New System.Windows.Forms.PictureBox
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.veeretanupp = New System.Windows.Forms.Button
         Me.t2ringupilt = New System.Windows.Forms.PictureBox
-        Me.Button2 = New System.Windows.Forms.Button
+        Me.seadednupp = New System.Windows.Forms.Button
         Me.avaDialoog = New System.Windows.Forms.OpenFileDialog
         Me.Vastusoige_label = New System.Windows.Forms.Label
         CType(Me.pilt, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -39,23 +39,23 @@ Partial Class peaaken
         Me.pilt.TabIndex = 1
         Me.pilt.TabStop = False
         '
-        'Button1
+        'veeretanupp
         '
-        Me.Button1.BackColor = System.Drawing.SystemColors.ActiveBorder
-        Me.Button1.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button1.FlatAppearance.BorderColor = System.Drawing.Color.Gray
-        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(186, Byte))
-        Me.Button1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Button1.ImageAlign = System.Drawing.ContentAlignment.BottomCenter
-        Me.Button1.Location = New System.Drawing.Point(0, 0)
-        Me.Button1.Margin = New System.Windows.Forms.Padding(0)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 24)
-        Me.Button1.TabIndex = 3
-        Me.Button1.Text = "Veereta"
-        Me.Button1.UseCompatibleTextRendering = True
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.veeretanupp.BackColor = System.Drawing.SystemColors.ActiveBorder
+        Me.veeretanupp.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.veeretanupp.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.veeretanupp.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.veeretanupp.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(186, Byte))
+        Me.veeretanupp.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.veeretanupp.ImageAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.veeretanupp.Location = New System.Drawing.Point(0, 0)
+        Me.veeretanupp.Margin = New System.Windows.Forms.Padding(0)
+        Me.veeretanupp.Name = "veeretanupp"
+        Me.veeretanupp.Size = New System.Drawing.Size(75, 24)
+        Me.veeretanupp.TabIndex = 3
+        Me.veeretanupp.Text = "Veereta"
+        Me.veeretanupp.UseCompatibleTextRendering = True
+        Me.veeretanupp.UseVisualStyleBackColor = False
         '
         't2ringupilt
         '
@@ -66,21 +66,21 @@ Partial Class peaaken
         Me.t2ringupilt.TabIndex = 5
         Me.t2ringupilt.TabStop = False
         '
-        'Button2
+        'seadednupp
         '
-        Me.Button2.BackColor = System.Drawing.SystemColors.ActiveBorder
-        Me.Button2.FlatAppearance.BorderColor = System.Drawing.Color.Gray
-        Me.Button2.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(186, Byte))
-        Me.Button2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Button2.Location = New System.Drawing.Point(75, 0)
-        Me.Button2.Margin = New System.Windows.Forms.Padding(0)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(75, 24)
-        Me.Button2.TabIndex = 6
-        Me.Button2.Text = "Seaded"
-        Me.Button2.UseCompatibleTextRendering = True
-        Me.Button2.UseVisualStyleBackColor = False
+        Me.seadednupp.BackColor = System.Drawing.SystemColors.ActiveBorder
+        Me.seadednupp.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.seadednupp.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.seadednupp.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(186, Byte))
+        Me.seadednupp.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.seadednupp.Location = New System.Drawing.Point(75, 0)
+        Me.seadednupp.Margin = New System.Windows.Forms.Padding(0)
+        Me.seadednupp.Name = "seadednupp"
+        Me.seadednupp.Size = New System.Drawing.Size(75, 24)
+        Me.seadednupp.TabIndex = 6
+        Me.seadednupp.Text = "Seaded"
+        Me.seadednupp.UseCompatibleTextRendering = True
+        Me.seadednupp.UseVisualStyleBackColor = False
         '
         'avaDialoog
         '
@@ -108,8 +108,8 @@ Partial Class peaaken
         Me.ClientSize = New System.Drawing.Size(752, 562)
         Me.Controls.Add(Me.Vastusoige_label)
         Me.Controls.Add(Me.t2ringupilt)
-        Me.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.seadednupp)
+        Me.Controls.Add(Me.veeretanupp)
         Me.Controls.Add(Me.pilt)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -123,9 +123,9 @@ Partial Class peaaken
 
     End Sub
     Friend WithEvents pilt As System.Windows.Forms.PictureBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents veeretanupp As System.Windows.Forms.Button
     Friend WithEvents t2ringupilt As System.Windows.Forms.PictureBox
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents seadednupp As System.Windows.Forms.Button
     Friend WithEvents avaDialoog As System.Windows.Forms.OpenFileDialog
     Friend WithEvents Vastusoige_label As System.Windows.Forms.Label
 End Class

@@ -178,7 +178,7 @@ Public Class peaaken
     End Sub
 
     'Nupule vajutamisele reageerimine --------------------------------------------------------------------------------------------------------------------------------
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub veeretanupp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles veeretanupp.Click
 
         t2ringunumber = viskaT2ringut()
 
@@ -296,7 +296,7 @@ Public Class peaaken
         fail.Close()
     End Sub
 
-    Private Sub seaded_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub seaded_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles seadednupp.Click
         Seaded.Visible = True
     End Sub
 

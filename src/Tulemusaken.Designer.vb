@@ -23,7 +23,7 @@ Partial Class Tulemusaken
         Me.koht2 = New System.Windows.Forms.Label()
         Me.koht3 = New System.Windows.Forms.Label()
         Me.koht4 = New System.Windows.Forms.Label()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.sulgenupp = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'koht1
@@ -58,21 +58,21 @@ Partial Class Tulemusaken
         Me.koht4.Size = New System.Drawing.Size(0, 13)
         Me.koht4.TabIndex = 3
         '
-        'Button1
+        'sulgenupp
         '
-        Me.Button1.Location = New System.Drawing.Point(45, 142)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 23)
-        Me.Button1.TabIndex = 4
-        Me.Button1.Text = "Sulge"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.sulgenupp.Location = New System.Drawing.Point(45, 142)
+        Me.sulgenupp.Name = "sulgenupp"
+        Me.sulgenupp.Size = New System.Drawing.Size(75, 23)
+        Me.sulgenupp.TabIndex = 4
+        Me.sulgenupp.Text = "Sulge"
+        Me.sulgenupp.UseVisualStyleBackColor = True
         '
         'Tulemusaken
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(177, 177)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.sulgenupp)
         Me.Controls.Add(Me.koht4)
         Me.Controls.Add(Me.koht3)
         Me.Controls.Add(Me.koht2)
@@ -89,5 +89,5 @@ Partial Class Tulemusaken
     Friend WithEvents koht2 As System.Windows.Forms.Label
     Friend WithEvents koht3 As System.Windows.Forms.Label
     Friend WithEvents koht4 As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents sulgenupp As System.Windows.Forms.Button
 End Class

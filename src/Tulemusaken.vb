@@ -31,7 +31,7 @@ Public Class Tulemusaken
     ''' <summary>
     ''' The form is only hidden, not closed, so the main window is told here to realign the players.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub sulgenupp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sulgenupp.Click
         peaaken.joondamangijad()
         Me.Hide()
     End Sub

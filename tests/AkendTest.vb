@@ -15,7 +15,7 @@ Public Class AkendTest
         aknad.peaaken.Show()
         aknad.Kysimuseaken.Hide()
         aknad.Tulemusaken.Hide()
-        aknad.peaaken.Button2.PerformClick()
+        aknad.peaaken.seadednupp.PerformClick()
         aknad.Seaded.mangijatearvbox.Value = arv
         aknad.Seaded.nimi1box.Text = "Mari"
         aknad.Seaded.nimi2box.Text = "Jüri"
@@ -74,7 +74,7 @@ Public Class AkendTest
     <Fact>
     Sub Veereta_LiigutabNuppuJaKysibVoiAnnabKaigu()
         UusMang(2)
-        aknad.peaaken.Button1.PerformClick()
+        aknad.peaaken.veeretanupp.PerformClick()
         Dim ruut As Integer = aknad.peaaken.playerasukoht(1)
         Assert.InRange(ruut, 1, 6)
         Assert.Equal(aknad.peaaken.kysitakse(ruut), aknad.Kysimuseaken.Visible)
@@ -108,7 +108,7 @@ Public Class AkendTest
         Assert.Equal("2. koht: Jüri", aknad.Tulemusaken.koht2.Text)
         Assert.Equal("", aknad.Tulemusaken.koht3.Text)
 
-        aknad.Tulemusaken.Button1.PerformClick()
+        aknad.Tulemusaken.sulgenupp.PerformClick()
         Assert.False(aknad.Tulemusaken.Visible)
         Assert.Equal({0, 0}, {aknad.peaaken.playerasukoht(1), aknad.peaaken.playerasukoht(2)})
         Assert.Equal({True, True}, {aknad.peaaken.playerin(1), aknad.peaaken.playerin(2)})

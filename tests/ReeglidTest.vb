@@ -85,7 +85,7 @@ Public Class ReeglidTest
         aknad.peaaken.oigeVTegevus(99) = 0
         Vasta(2, 99, aknad.Kysimuseaken.vastus1label)
         Assert.True(aknad.Tulemusaken.Visible)
-        aknad.Tulemusaken.Button1.PerformClick()
+        aknad.Tulemusaken.sulgenupp.PerformClick()
 
         Vasta(2, 99, aknad.Kysimuseaken.vastus1label)
         Vasta(1, 99, aknad.Kysimuseaken.vastus1label)
