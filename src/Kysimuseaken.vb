@@ -51,7 +51,7 @@ Public Class Kysimuseaken
         If peaaken.oigeVTegevus(peaaken.playerasukoht(peaaken.activeplayer)) = 0 Then
             Oigelabel.Text = "Õige vastuse korral: Jääd paigale"
         ElseIf peaaken.oigeVTegevus(peaaken.playerasukoht(peaaken.activeplayer)) = 1 Then
-            Oigelabel.Text = "Õige vastuse korral: Liigud edasi " & peaaken.OigeVSamm(peaaken.playerasukoht(peaaken.activeplayer)) & " sammu"
+            Oigelabel.Text = "Õige vastuse korral: Liigud edasi " & peaaken.oigeVSamm(peaaken.playerasukoht(peaaken.activeplayer)) & " sammu"
         ElseIf peaaken.oigeVTegevus(peaaken.playerasukoht(peaaken.activeplayer)) = 2 Then
             Oigelabel.Text = "Õige vastuse korral: Saad uue viske"
         ElseIf peaaken.oigeVTegevus(peaaken.playerasukoht(peaaken.activeplayer)) = 3 Then

@@ -118,10 +118,10 @@ Public Class peaaken
 
         'joonistame laua ruudud numbritega
         Do While i < 100
-            e.Graphics.FillEllipse(New SolidBrush(Color.FromArgb(taustv(i).ToArgb)), koordinaadidx(i), koordinaadidy(i), 36, 36)
-            e.Graphics.DrawEllipse(New Pen(Color.FromArgb(raam(i).ToArgb), 1), koordinaadidx(i), koordinaadidy(i), 36, 36)
+            e.Graphics.FillEllipse(New SolidBrush(taustv(i)), koordinaadidx(i), koordinaadidy(i), 36, 36)
+            e.Graphics.DrawEllipse(New Pen(raam(i), 1), koordinaadidx(i), koordinaadidy(i), 36, 36)
             numbrinihex = arvutaNumbriNiheX(i)
-            e.Graphics.DrawString(i + 1, tekst, New SolidBrush(Color.FromArgb(numbrivarv(i).ToArgb)), koordinaadidx(i) + numbrinihex, koordinaadidy(i) + numbrinihey)
+            e.Graphics.DrawString(i + 1, tekst, New SolidBrush(numbrivarv(i)), koordinaadidx(i) + numbrinihex, koordinaadidy(i) + numbrinihey)
             i = i + 1
         Loop
 
